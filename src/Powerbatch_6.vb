@@ -1,0 +1,101 @@
+Public Class Powerbatch_6
+
+    ''' <summary>
+    ''' Runs when the panel loads. If the per-user key under that SID path is missing, the panel is
+    ''' disabled and any leftover menu entries are removed.
+    ''' </summary>
+    Private Sub Powerbatch_6_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        If RegistryUsersKeyIsNothing("S-1-5-21-1000000000-2000000000-3000000000-1000\Software\Astase\PowerBatch") Then
+            Me.Enabled = False
+            ' An entry is removed only when its command subkey exists. The command subkey is
+            ' deleted first, then the parent verb key.
+            If Not RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBComp\command") Then
+                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
+                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp")
+            End If
+            If Not RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBSbyS\command") Then
+                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
+                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS")
+            End If
+            If Not RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBEdit\command") Then
+                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
+                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit")
+            End If
+        Else
+            Me.Enabled = True
+        End If
+
+        ' Each box follows the parent verb key. Setting Checked raises CheckedChanged, so an entry
+        ' that already exists is written again with the label and command from the handler.
+        If RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBComp") Then
+            Me.CheckBox1.CheckState = CheckState.Unchecked
+        Else
+            Me.CheckBox1.CheckState = CheckState.Checked
+        End If
+
+        If RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBEdit") Then
+            Me.CheckBox2.CheckState = CheckState.Unchecked
+        Else
+            Me.CheckBox2.CheckState = CheckState.Checked
+        End If
+
+        If RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBSbyS") Then
+            Me.CheckBox3.CheckState = CheckState.Unchecked
+        Else
+            Me.CheckBox3.CheckState = CheckState.Checked
+        End If
+
+        ' Each tooltip shows the key its box writes.
+        Infobulle(Me.CheckBox1, "HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBComp\command")
+        Infobulle(Me.CheckBox2, "HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBEdit\command")
+        Infobulle(Me.CheckBox3, "HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBSbyS\command")
+
+    End Sub
+
+    ''' <summary>
+    ''' Checking adds the verb under batfile\shell. The default value of the verb key is the menu
+    ''' text, and &amp; marks the access key. Unchecking removes the command subkey, then the verb
+    ''' key.
+    ''' </summary>
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+
+        If Me.CheckBox1.Checked Then
+            CreateRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBComp", "", "Compile&r")
+            ' %1 becomes the clicked file. The quotes keep a path with spaces as one argument.
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBComp\command", "", """C:\Program Files\Astase\PowerBatch\PowerBatch.exe"" -c ""%1""")
+        Else
+            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
+            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp")
+        End If
+
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+
+        If Me.CheckBox2.Checked Then
+            CreateRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBEdit", "", "Editer avec Po&werBatch")
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBEdit\command", "", """C:\Program Files\Astase\PowerBatch\PowerBatch.exe"" ""%1""")
+        Else
+            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
+            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit")
+        End If
+
+    End Sub
+
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+
+        If Me.CheckBox3.Checked Then
+            CreateRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBSbyS", "", "&Test Pas à Pas")
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBSbyS\command", "", """C:\Program Files\Astase\PowerBatch\PowerBatch.exe"" -s ""%1""")
+        Else
+            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
+            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS")
+        End If
+
+    End Sub
+
+End Class
