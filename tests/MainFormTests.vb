@@ -21,4 +21,49 @@ Public Class MainFormTests
         Next
     End Sub
 
+    <Fact>
+    Sub PanneauChoisi_EstRemontreAuDemarrageSuivant()
+        NouvelleFenetre().ComboBox1.SelectedIndex = 4
+        Assert.Equal(4, Rouvrir().ComboBox1.SelectedIndex)
+        Assert.True(MyProject.Forms.AVG10.Visible)
+    End Sub
+
+    <Fact>
+    Sub PremierPlan_EstAppliqueEtGarde()
+        Dim Fenetre = NouvelleFenetre()
+        Fenetre.CheckBox1.Checked = True
+        Assert.True(Fenetre.TopMost)
+        Fenetre = Rouvrir()
+        Assert.True(Fenetre.CheckBox1.Checked)
+        Assert.True(Fenetre.TopMost)
+        Fenetre.CheckBox1.Checked = False
+        Assert.False(Rouvrir().TopMost)
+    End Sub
+
+    'Le programme tourne à part, car End termine le processus : evilwm ferme la fenêtre, xdotool clique sur Oui
+    <Fact>
+    Sub Fermeture_OuiLanceLeRedemarrageEtTermine()
+        MyProject.Forms.MainForm = Nothing
+        Application.DoEvents()
+        Dim Journal = IO.Path.GetTempFileName()
+        Dim Gestionnaire = Process.Start("evilwm")
+        Dim Lancement As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TEST.exe") & """") With {.UseShellExecute = False}
+        Lancement.EnvironmentVariables("STUBS_LOG") = Journal
+        Dim Programme = Process.Start(Lancement)
+        Try
+            Xdotool("search --sync --onlyvisible --name ""Menu contextuel"" mousemove 0 0 sleep 1 mousemove --window %1 50 50 sleep 1 key ctrl+alt+Escape")
+            Xdotool("search --sync --onlyvisible --name ^Yes$ sleep 1 mousemove --window %1 10 10 click 1")
+            Assert.True(Programme.WaitForExit(20000))
+            Assert.Equal("shutdown.exe -r -t 10 -f -c Redémarrage dans 10 secondes", IO.File.ReadAllText(Journal).Trim())
+        Finally
+            If Not Programme.HasExited Then Programme.Kill()
+            Gestionnaire.Kill()
+        End Try
+    End Sub
+
+    Private Sub Xdotool(ByVal Arguments As String)
+        Dim Commande = Process.Start("xdotool", Arguments)
+        If Not Commande.WaitForExit(20000) Then Commande.Kill()
+    End Sub
+
 End Class

@@ -1,12 +1,18 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-'Outils communs aux tests : fenêtre principale neuve et base de registres vide
+'Outils communs aux tests : fenêtre principale neuve, base de registres et pref.ini vides
 Module Outils
 
-    'Ferme la fenêtre principale (et les panneaux qu'elle contient), vide le registre, puis l'ouvre à nouveau
+    'Vide le registre et pref.ini, puis ouvre une fenêtre principale neuve
     Function NouvelleFenetre() As TEST.MainForm
-        MyProject.Forms.MainForm = Nothing
         NettoyerRegistre()
+        IO.File.Delete(CStr(TEST.IniPath).Replace("\", "/"))
+        Return Rouvrir()
+    End Function
+
+    'Ferme la fenêtre principale (et les panneaux qu'elle contient), puis l'ouvre à nouveau
+    Function Rouvrir() As TEST.MainForm
+        MyProject.Forms.MainForm = Nothing
         MyProject.Forms.MainForm.Show()
         Application.DoEvents()
         Return MyProject.Forms.MainForm
