@@ -53,7 +53,7 @@ Public Class Bureau
         ' Each string runs through cmd /c. Process.Start does not wait, so pause keeps the window
         ' open until OCsetup has finished.
         lireU = "/c echo Veuillez patienter durant la désinstallation des gadgets... & OCsetup WindowsGadgetPlatform /uninstall & echo. & echo Désinstallation terminée. & pause"
-        lire = "/c echo Veuillez patienter durant l'installation des gadgets. & echo Note : Cela peut prendre plusieurs minutes... & OCsetup WindowsGadgetPlatform & echo. & echo Installation terminée. & pause"
+        lire = "/c echo Veuillez patienter durant l’installation des gadgets. & echo Note : Cela peut prendre plusieurs minutes... & OCsetup WindowsGadgetPlatform & echo. & echo Installation terminée. & pause"
         ' The Gadgets folder is the only test of whether gadgets are installed. Dir returns an
         ' empty string when it is missing.
         If Dir("C:\Program Files\Windows Sidebar\Gadgets", vbDirectory) = "" Then

@@ -10,17 +10,17 @@ Public Class Powerbatch_6
             Me.Enabled = False
             ' An entry is removed only when its command subkey exists. The command subkey is
             ' deleted first, then the parent verb key.
-            If Not RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBComp\command") Then
-                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
-                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp")
+            If Not RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBComp\command") Then
+                DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
+                DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp")
             End If
-            If Not RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBSbyS\command") Then
-                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
-                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS")
+            If Not RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBSbyS\command") Then
+                DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
+                DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS")
             End If
-            If Not RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBEdit\command") Then
-                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
-                DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit")
+            If Not RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBEdit\command") Then
+                DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
+                DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit")
             End If
         Else
             Me.Enabled = True
@@ -28,19 +28,19 @@ Public Class Powerbatch_6
 
         ' Each box follows the parent verb key. Setting Checked raises CheckedChanged, so an entry
         ' that already exists is written again with the label and command from the handler.
-        If RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBComp") Then
+        If RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBComp") Then
             Me.CheckBox1.CheckState = CheckState.Unchecked
         Else
             Me.CheckBox1.CheckState = CheckState.Checked
         End If
 
-        If RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBEdit") Then
+        If RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBEdit") Then
             Me.CheckBox2.CheckState = CheckState.Unchecked
         Else
             Me.CheckBox2.CheckState = CheckState.Checked
         End If
 
-        If RegistryClassesRootKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBSbyS") Then
+        If RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBSbyS") Then
             Me.CheckBox3.CheckState = CheckState.Unchecked
         Else
             Me.CheckBox3.CheckState = CheckState.Checked
@@ -61,13 +61,12 @@ Public Class Powerbatch_6
     Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
 
         If Me.CheckBox1.Checked Then
-            CreateRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBComp", "", "Compile&r")
             ' %1 becomes the clicked file. The quotes keep a path with spaces as one argument.
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBComp\command", "", """C:\Program Files\Astase\PowerBatch\PowerBatch.exe"" -c ""%1""")
         Else
-            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
-            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp")
+            DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp\command")
+            DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBComp")
         End If
 
     End Sub
@@ -75,12 +74,11 @@ Public Class Powerbatch_6
     Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 
         If Me.CheckBox2.Checked Then
-            CreateRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBEdit", "", "Editer avec Po&werBatch")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBEdit\command", "", """C:\Program Files\Astase\PowerBatch\PowerBatch.exe"" ""%1""")
         Else
-            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
-            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit")
+            DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit\command")
+            DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBEdit")
         End If
 
     End Sub
@@ -88,12 +86,11 @@ Public Class Powerbatch_6
     Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
 
         If Me.CheckBox3.Checked Then
-            CreateRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBSbyS", "", "&Test Pas à Pas")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBSbyS\command", "", """C:\Program Files\Astase\PowerBatch\PowerBatch.exe"" -s ""%1""")
         Else
-            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
-            DeleteRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS")
+            DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS\command")
+            DeleteLocalMachineRegistryKey("SOFTWARE\Classes\batfile\shell\PBSbyS")
         End If
 
     End Sub

@@ -40,13 +40,12 @@ Public Class MainFormTests
         Assert.False(Rouvrir().TopMost)
     End Sub
 
-    'Le programme tourne à part, car End termine le processus : evilwm ferme la fenêtre, xdotool clique sur Oui
+    'Le programme tourne à part, car End termine le processus : le gestionnaire de fenêtres evilwm, lancé par la commande de test, ferme la fenêtre (Ctrl+Alt+Échap), xdotool clique sur Oui
     <Fact>
     Sub Fermeture_OuiLanceLeRedemarrageEtTermine()
         MyProject.Forms.MainForm = Nothing
         Application.DoEvents()
         Dim Journal = IO.Path.GetTempFileName()
-        Dim Gestionnaire = Process.Start("evilwm")
         Dim Lancement As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TEST.exe") & """") With {.UseShellExecute = False}
         Lancement.EnvironmentVariables("STUBS_LOG") = Journal
         Dim Programme = Process.Start(Lancement)
@@ -57,7 +56,6 @@ Public Class MainFormTests
             Assert.Equal("shutdown.exe -r -t 10 -f -c Redémarrage dans 10 secondes", IO.File.ReadAllText(Journal).Trim())
         Finally
             If Not Programme.HasExited Then Programme.Kill()
-            Gestionnaire.Kill()
         End Try
     End Sub
 
