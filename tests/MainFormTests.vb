@@ -59,6 +59,32 @@ Public Class MainFormTests
         End Try
     End Sub
 
+    'Lancé en tant qu'utilisateur nobody (setpriv) depuis une copie lisible par tous, le programme n'est pas administrateur : xdotool clique sur OK dans la boîte "Erreur"
+    <Fact>
+    Sub NonAdministrateur_AfficheErreurEtTermine()
+        Dim Dossier = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(Dossier)
+        Try
+            For Each Fichier In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+                IO.File.Copy(Fichier, IO.Path.Combine(Dossier, IO.Path.GetFileName(Fichier)))
+            Next
+            Dim Autorisation = IO.Path.Combine(Dossier, "Xauthority")
+            IO.File.Copy(Environment.GetEnvironmentVariable("XAUTHORITY"), Autorisation)
+            Process.Start("chmod", "-R a+rX """ & Dossier & """").WaitForExit()
+            Dim Lancement As New ProcessStartInfo("setpriv", "--reuid=nobody --regid=nogroup --clear-groups mono """ & IO.Path.Combine(Dossier, "TEST.exe") & """") With {.UseShellExecute = False}
+            Lancement.EnvironmentVariables("XAUTHORITY") = Autorisation
+            Dim Programme = Process.Start(Lancement)
+            Try
+                Xdotool("search --sync --onlyvisible --name ^Erreur$ search --sync --onlyvisible --name ^OK$ sleep 1 mousemove --window %1 10 10 click 1")
+                Assert.True(Programme.WaitForExit(20000))
+            Finally
+                If Not Programme.HasExited Then Programme.Kill()
+            End Try
+        Finally
+            IO.Directory.Delete(Dossier, True)
+        End Try
+    End Sub
+
     Private Sub Xdotool(ByVal Arguments As String)
         Dim Commande = Process.Start("xdotool", Arguments)
         If Not Commande.WaitForExit(20000) Then Commande.Kill()
