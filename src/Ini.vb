@@ -2,8 +2,8 @@ Module Ini
     Declare Function GetPrivateProfileInt Lib "Kernel32" Alias "GetPrivateProfileIntA" _
         (ByVal lpApplicationName As String, _
          ByVal lpKeyName As String, _
-         ByVal nDefault As Long, _
-         ByVal lpFileName As String) As Long
+         ByVal nDefault As Integer, _
+         ByVal lpFileName As String) As Integer
     ''' <summary>
     ''' Each call returns the number of characters copied into the buffer.
     ''' </summary>
@@ -18,7 +18,7 @@ Module Ini
         (ByVal lpApplicationName As String, _
          ByVal lpKeyName As String, _
          ByVal lpString As String, _
-         ByVal lplFileName As String) As Long
+         ByVal lplFileName As String) As Integer
 
     ''' <summary>
     ''' The preferences file sits next to the executable.
@@ -48,9 +48,9 @@ Module Ini
             cKeyValue = Space(255)
             LireIni = GetPrivateProfileString(cAppName, cKeyName, cKeyDefault, cKeyValue, 255, cProfName)
         End If
-        ' The API fills a fixed-width buffer, so Trim removes the padding spaces left after the
-        ' value.
-        cKeyValue = Trim(cKeyValue)
+        ' The API fills a fixed-width buffer and ends the value with a null character, so Trim
+        ' removes the padding spaces left after the value, then the null is cut off.
+        cKeyValue = Trim(cKeyValue).TrimEnd(Chr(0))
     End Function
 
     Function EcrireDansIni(ByVal cAppName As String, ByVal cKeyName As String, ByVal cKeyValue As String, _

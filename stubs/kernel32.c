@@ -1,6 +1,6 @@
 /* Stand-in for three kernel32 functions (not part of the program): a small INI file reader and
- * writer with the signatures of the Declares in src/Ini.vb (VB Long is 64 bits, Integer 32,
- * Int16 16). A '\' in a file name is read as '/'. stubs/run builds it into libKernel32.so. */
+ * writer with the signatures of the Declares in src/Ini.vb (VB Integer is 32 bits, Int16 16).
+ * A '\' in a file name is read as '/'. stubs/run builds it into libKernel32.so. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -110,14 +110,14 @@ int GetPrivateProfileStringA(const char *app, const char *key, const char *def, 
     return n;
 }
 
-long GetPrivateProfileIntA(const char *app, const char *key, long def, const char *file)
+int GetPrivateProfileIntA(const char *app, const char *key, int def, const char *file)
 {
     char value[64];
     if (GetPrivateProfileStringA(app, key, "", value, sizeof value, file) == 0) return def;
     return strtol(value, NULL, 10);
 }
 
-long WritePrivateProfileStringA(const char *app, const char *key, const char *value, const char *file)
+int WritePrivateProfileStringA(const char *app, const char *key, const char *value, const char *file)
 {
     Ini ini = load(file);
     char path[4096], text[2048];
@@ -141,7 +141,7 @@ long WritePrivateProfileStringA(const char *app, const char *key, const char *va
     unix_path(file, path, sizeof path);
     FILE *f = fopen(path, "w");
     for (i = 0; f && i < ini.count; i++) fprintf(f, "%s\n", ini.line[i]);
-    long ok = f && fclose(f) == 0;
+    int ok = f && fclose(f) == 0;
     release(&ini);
     return ok;
 }

@@ -33,6 +33,9 @@ Public Class MainFormTests
         Dim Fenetre = NouvelleFenetre()
         Fenetre.CheckBox1.Checked = True
         Assert.True(Fenetre.TopMost)
+        Dim Valeur As String = Nothing
+        LireIni(Rubrique_Options, Cle_OnTop, "", Valeur, IniPath)
+        Assert.Equal("1", Valeur)
         Fenetre = Rouvrir()
         Assert.True(Fenetre.CheckBox1.Checked)
         Assert.True(Fenetre.TopMost)
