@@ -28,8 +28,8 @@ Public Class Bureau
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim erA, erB As String
-        erA = "/s " & Chr(34) & "C:\Program Files\Microsoft Office\Office14\GROOVEEX.DLL" & Chr(34) & " & echo Terminé !"
-        erB = "/u /s " & Chr(34) & "C:\Program Files\Microsoft Office\Office14\GROOVEEX.DLL" & Chr(34) & " & echo Terminé !"
+        erA = "/s " & Chr(34) & "C:\Program Files\Microsoft Office\Office14\GROOVEEX.DLL" & Chr(34)
+        erB = "/u /s " & Chr(34) & "C:\Program Files\Microsoft Office\Office14\GROOVEEX.DLL" & Chr(34)
 
         Dim Rep As String
         ' Yes hides the entry. No asks again, and Yes then restores it, so answering No twice

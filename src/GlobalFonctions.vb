@@ -21,23 +21,29 @@ Module GlobalFonctions
     Public Function RegistryClassesRootKeyIsNothing(KeyName As String)
         ' True means the key could not be opened under HKEY_CLASSES_ROOT, either because it is
         ' absent or because it is unreadable.
-        If My.Computer.Registry.ClassesRoot.OpenSubKey(KeyName) Is Nothing Then
+        Dim Cle = My.Computer.Registry.ClassesRoot.OpenSubKey(KeyName)
+        If Cle Is Nothing Then
             Return True
         Else
+            Cle.Close()
             Return False
         End If
     End Function
     Public Function RegistryLocalMachineKeyIsNothing(KeyName As String)
-        If My.Computer.Registry.LocalMachine.OpenSubKey(KeyName) Is Nothing Then
+        Dim Cle = My.Computer.Registry.LocalMachine.OpenSubKey(KeyName)
+        If Cle Is Nothing Then
             Return True
         Else
+            Cle.Close()
             Return False
         End If
     End Function
     Public Function RegistryUsersKeyIsNothing(KeyName As String)
-        If My.Computer.Registry.Users.OpenSubKey(KeyName) Is Nothing Then
+        Dim Cle = My.Computer.Registry.Users.OpenSubKey(KeyName)
+        If Cle Is Nothing Then
             Return True
         Else
+            Cle.Close()
             Return False
         End If
     End Function
@@ -60,7 +66,7 @@ Module GlobalFonctions
     Public Sub CreateRegistryKey(KeyName As String)
         ' CreateSubKey opens the key if it already exists, so calling this twice is harmless. It
         ' only works under HKEY_CLASSES_ROOT.
-        My.Computer.Registry.ClassesRoot.CreateSubKey(KeyName)
+        My.Computer.Registry.ClassesRoot.CreateSubKey(KeyName).Close()
     End Sub
 
     'Créer une InfoBulle et lui donner un texte
@@ -143,7 +149,7 @@ Module GlobalFonctions
 
     Public Sub AfficherNotificationFermeture()
         Dim reponse As Integer
-        reponse = MsgBox("il est préférable de redémarrer votre ordinateur afin que les changements effectués aient bien été pris en compte. Voulez-vous redémarrer ?", MsgBoxStyle.Question + vbCritical _
+        reponse = MsgBox("il est préférable de redémarrer votre ordinateur afin que les changements effectués aient bien été pris en compte. Voulez-vous redémarrer ?", MsgBoxStyle.Question _
                    + vbYesNo, "Avertissement")
         If reponse = vbYes Then 'Si l'utilisateur dit Oui
             ' This forces a restart after a 10 second delay and closes running programs without

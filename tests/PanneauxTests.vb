@@ -19,7 +19,7 @@ Public Class PanneauxTests
     <Fact>
     Sub Bureau_Groove_OuiDesinscritNonPuisOuiInscrit()
         NouvelleFenetre()
-        Dim Dll = "C:\Program Files\Microsoft Office\Office14\GROOVEEX.DLL & echo Terminé !"
+        Dim Dll = "C:\Program Files\Microsoft Office\Office14\GROOVEEX.DLL"
         Assert.Equal("regsvr32.exe /u /s " & Dll, Journal(Sub() Cliquer(MyProject.Forms.Bureau.Button1, "Yes")))
         Assert.Equal("regsvr32.exe /s " & Dll, Journal(Sub() Cliquer(MyProject.Forms.Bureau.Button1, "No", "Yes")))
     End Sub
