@@ -3,13 +3,15 @@
 ''' HKEY_CLASSES_ROOT, and its CheckedChanged handler writes or removes that whole group.
 ''' </summary>
 Public Class Autres_sur_fichier
+    Private Chargement As Boolean
     ''' <summary>
     ''' Reads the registry into the boxes, then sets the tooltips. The designer leaves every box
-    ''' unchecked, so assigning Checked here raises that box's CheckedChanged handler, which
-    ''' rewrites its full key set on every load. Assigning Unchecked changes nothing and raises no
-    ''' event.
+    ''' unchecked, so assigning Checked here raises that box's CheckedChanged handler; while
+    ''' Chargement is set, the handlers write nothing, so opening the panel leaves the registry as
+    ''' it is. Assigning Unchecked changes nothing and raises no event.
     ''' </summary>
     Private Sub Autres_sur_fichier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Chargement = True
         ' The box shows ticked if any single key of the group exists. It is unticked only when all
         ' of them are absent. And does not short-circuit, so every lookup runs.
         If RegistryClassesRootKeyIsNothing("Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("CLSID\{450D8FBA-AD25-11D0-98A8-0800361B1103}\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("Drive\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") Then
@@ -76,12 +78,14 @@ Public Class Autres_sur_fichier
         Infobulle(CheckBox7, "HKEY_CLASSES_ROOT\*\shellex\ContextMenuHandlers\{90AA3A4E-1CBA-4233-B8BB-535773D48449}")
         Infobulle(CheckBox6, "HKEY_CLASSES_ROOT\AllFilesystemObjects\shellex\ContextMenuHandlers\{474C98EE-CF3D-41f5-80E3-4AAB0AB04301}" & Chr(13) & "HKEY_CLASSES_ROOT\AllFilesystemObjects\shellex\ContextMenuHandlers\CopyASPathMenu" & Chr(13) & "HKEY_CLASSES_ROOT\AllFilesystemObjects\shellex\ContextMenuHandlers\SendTo" & Chr(13) & "HKEY_CLASSES_ROOT\AllFilesystemObjects\shellex\PropertySheetHandlers\{7EFA68C6-086B-43e1-A2D2-55A113531240}")
         Infobulle(CheckBox8, "HKEY_CLASSES_ROOT\*\shellex\ContextMenuHandlers\{a2a9545d-a0c2-42b4-9708-a0b2badd77c8}")
+        Chargement = False
     End Sub
 
     ''' <summary>
     ''' Adds or removes an elevated run-as verb for executables.
     ''' </summary>
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox1.Checked = True Then
             CreateRegistryKey("exefile\shell\runas")
             ' The HasLUAShield value only has to exist, so an empty string is enough. Explorer
@@ -107,6 +111,7 @@ Public Class Autres_sur_fichier
     ''' handler. Unticking removes every location again.
     ''' </summary>
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox2.Checked = True Then
 
             CreateRegistryKey("Directandy\Shellex\ContextMenuHandlers\Sharing")
@@ -150,6 +155,7 @@ Public Class Autres_sur_fichier
     ''' Here the handler CLSID is the key name itself, so the default values are written empty.
     ''' </summary>
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox3.Checked = True Then
             CreateRegistryKey("Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}", "", "")
@@ -177,6 +183,7 @@ Public Class Autres_sur_fichier
     End Sub
 
     Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox4.Checked = True Then
             CreateRegistryKey("Folder\ShellEx\ContextMenuHandlers\Library Location")
             ' The default value holds the CLSID of the handler behind the library entry.
@@ -191,6 +198,7 @@ Public Class Autres_sur_fichier
     ''' files and installer packages all get the same entry.
     ''' </summary>
     Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox5.Checked = True Then
             CreateRegistryKey("exefile\shellex\ContextMenuHandlers\Compatibility")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\exefile\shellex\ContextMenuHandlers\Compatibility", "", "{1d27f844-3a1f-4410-85ac-14651078412d}")
@@ -212,6 +220,7 @@ Public Class Autres_sur_fichier
     End Sub
 
     Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox6.Checked = True Then
             ' This key is created without a value because its name alone carries the CLSID. The
             ' next two keys hold theirs in the default value instead.
@@ -230,6 +239,7 @@ Public Class Autres_sur_fichier
     End Sub
 
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox7.Checked = True Then
             CreateRegistryKey("*\shellex\ContextMenuHandlers\{90AA3A4E-1CBA-4233-B8BB-535773D48449}")
             ' The key name is the handler CLSID, and the default value "Taskband Pin" is only a
@@ -241,6 +251,7 @@ Public Class Autres_sur_fichier
     End Sub
 
     Private Sub CheckBox8_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged
+        If Chargement Then Exit Sub
         If CheckBox8.Checked = True Then
             CreateRegistryKey("*\shellex\ContextMenuHandlers\{a2a9545d-a0c2-42b4-9708-a0b2badd77c8}")
             ' As with the taskbar key, the CLSID is the key name and "Start Menu Pin" is only a

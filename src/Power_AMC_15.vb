@@ -4,11 +4,13 @@
 ''' is the only record of the entry; nothing else is stored.
 ''' </summary>
 Public Class Power_AMC_15
+    Private Chargement As Boolean
     ''' <summary>
-    ''' Reads the registry into the boxes and builds the tooltips. Because checking a box writes
-    ''' keys, loading also rewrites every entry that is already present.
+    ''' Reads the registry into the boxes and builds the tooltips. Checking a box writes keys, but
+    ''' not while Chargement is set, so loading leaves every entry as it is.
     ''' </summary>
     Private Sub Power_AMC_15_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Chargement = True
         ' Without the machine-wide application class, the whole panel is disabled, including the
         ' select-all box, which sits on the form outside the group box. The states below are still
         ' read so the boxes show what is registered.
@@ -18,9 +20,9 @@ Public Class Power_AMC_15
             Me.Enabled = True
         End If
         ' The boxes start unchecked, so assigning Checked here raises that box's CheckedChanged
-        ' handlers. Those handlers rewrite the extension's default value and FileName for the
-        ' current architecture. Assigning Unchecked raises nothing. Only the Shellnew subkey is
-        ' tested, so a Shellnew key without FileName still shows as checked.
+        ' handlers, which write nothing while Chargement is set; the select-all box still follows.
+        ' Assigning Unchecked raises nothing. Only the Shellnew subkey is tested, so a Shellnew key
+        ' without FileName still shows as checked.
         If RegistryClassesRootKeyIsNothing(".MAE\Shellnew") Then
             CheckBox1.CheckState = CheckState.Unchecked
         Else
@@ -98,12 +100,14 @@ Public Class Power_AMC_15
         Infobulle(CheckBox10, "HKEY_CLASSES_ROOT\.MSX" & vbCr & "HKEY_CLASSES_ROOT\.MSX\Shellnew")
         'Création d'objet infobulle et définit les proriétés pour chaque action créer par la clé .MTM
         Infobulle(CheckBox11, "HKEY_CLASSES_ROOT\.MTM" & vbCr & "HKEY_CLASSES_ROOT\.MTM\Shellnew")
+        Chargement = False
     End Sub
     ''' <summary>
     ''' Checking writes the .MAE default value and its ShellNew template, and unchecking deletes
     ''' both keys. CheckBox2 to CheckBox11 follow the same pattern for their own extensions.
     ''' </summary>
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+        If Chargement Then Exit Sub
         ' The two branches differ only in the template path. On a 64-bit system the path points
         ' under "Program Files (x86)", otherwise under "Program Files". The registry keys and
         ' values written are the same.
@@ -135,6 +139,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox2.Checked Then
                 CreateRegistryKey(".MCD\Shellnew")
@@ -156,6 +161,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox3.Checked Then
                 CreateRegistryKey(".MFI\Shellnew")
@@ -177,6 +183,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox4.Checked Then
                 CreateRegistryKey(".MGX\Shellnew")
@@ -198,6 +205,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox5.Checked Then
                 CreateRegistryKey(".MLB\Shellnew")
@@ -219,6 +227,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox6.Checked Then
                 CreateRegistryKey(".MLD\Shellnew")
@@ -240,6 +249,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox7.Checked Then
                 CreateRegistryKey(".MOO\Shellnew")
@@ -261,6 +271,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox8.Checked Then
                 CreateRegistryKey(".MPD\Shellnew")
@@ -282,6 +293,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox9.Checked Then
                 CreateRegistryKey(".MPM\Shellnew")
@@ -303,6 +315,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox10.Checked Then
                 CreateRegistryKey(".MSX\Shellnew")
@@ -324,6 +337,7 @@ Public Class Power_AMC_15
         End If
     End Sub
     Private Sub CheckBox11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.CheckedChanged
+        If Chargement Then Exit Sub
         If OS64bits() Then
             If CheckBox11.Checked Then
                 CreateRegistryKey(".MTM\Shellnew")

@@ -1,10 +1,12 @@
 Public Class Powerbatch_6
+    Private Chargement As Boolean
 
     ''' <summary>
     ''' Runs when the panel loads. If the per-user key under that SID path is missing, the panel is
     ''' disabled and any leftover menu entries are removed.
     ''' </summary>
     Private Sub Powerbatch_6_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Chargement = True
 
         If RegistryUsersKeyIsNothing("S-1-5-21-1000000000-2000000000-3000000000-1000\Software\Astase\PowerBatch") Then
             Me.Enabled = False
@@ -26,8 +28,8 @@ Public Class Powerbatch_6
             Me.Enabled = True
         End If
 
-        ' Each box follows the parent verb key. Setting Checked raises CheckedChanged, so an entry
-        ' that already exists is written again with the label and command from the handler.
+        ' Each box follows the parent verb key. Setting Checked raises CheckedChanged, which writes
+        ' nothing while Chargement is set, so an existing entry is left as it is.
         If RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\batfile\shell\PBComp") Then
             Me.CheckBox1.CheckState = CheckState.Unchecked
         Else
@@ -50,6 +52,7 @@ Public Class Powerbatch_6
         Infobulle(Me.CheckBox1, "HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBComp\command")
         Infobulle(Me.CheckBox2, "HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBEdit\command")
         Infobulle(Me.CheckBox3, "HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBSbyS\command")
+        Chargement = False
 
     End Sub
 
@@ -59,6 +62,7 @@ Public Class Powerbatch_6
     ''' key.
     ''' </summary>
     Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+        If Chargement Then Exit Sub
 
         If Me.CheckBox1.Checked Then
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBComp", "", "Compile&r")
@@ -72,6 +76,7 @@ Public Class Powerbatch_6
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        If Chargement Then Exit Sub
 
         If Me.CheckBox2.Checked Then
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBEdit", "", "Editer avec Po&werBatch")
@@ -84,6 +89,7 @@ Public Class Powerbatch_6
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+        If Chargement Then Exit Sub
 
         If Me.CheckBox3.Checked Then
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Classes\batfile\shell\PBSbyS", "", "&Test Pas à Pas")

@@ -1,9 +1,11 @@
 Public Class Spybot
+    Private Chargement As Boolean
 
     ''' <summary>
     ''' The panel stays disabled unless this class key exists under HKLM.
     ''' </summary>
     Private Sub Spybot_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Chargement = True
 
         If RegistryLocalMachineKeyIsNothing("SOFTWARE\Classes\SpybotSD.DisabledFile") Then
             Me.Enabled = False
@@ -12,7 +14,7 @@ Public Class Spybot
         End If
 
         ' The box shows Unchecked only when both the * and Folder verbs are absent. If either one
-        ' exists, it shows Checked, and the handler then writes both.
+        ' exists, it shows Checked, and the handler writes nothing while Chargement is set.
         If RegistryClassesRootKeyIsNothing("*\shell\sdfiles") And RegistryClassesRootKeyIsNothing("Folder\shell\sdfiles") Then
             Me.CheckBox33.CheckState = CheckState.Unchecked
         Else
@@ -21,11 +23,13 @@ Public Class Spybot
 
         ' Chr(13) puts each key on its own tooltip line.
         Infobulle(Me.CheckBox33, "HKEY_CLASSES_ROOT\*\shell\sdfiles" & Chr(13) & "HKEY_CLASSES_ROOT\*\shell\sdfiles\command" & Chr(13) & "HKEY_CLASSES_ROOT\Folder\shell\sdfiles" & Chr(13) & "HKEY_CLASSES_ROOT\Folder\shell\sdfiles\command")
+        Chargement = False
 
     End Sub
 
 
     Private Sub CheckBox33_CheckedChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox33.CheckedChanged
+        If Chargement Then Exit Sub
 
         Select Case Me.CheckBox33.Checked
             Case True

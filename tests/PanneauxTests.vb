@@ -53,9 +53,9 @@ Public Class PanneauxTests
         Next
     End Sub
 
-    'Au démarrage, une seule clé d'un groupe suffit à cocher sa case, qui réécrit alors tout le groupe
+    'Au démarrage, une seule clé d'un groupe suffit à cocher sa case, sans que le reste du groupe soit écrit
     <Fact>
-    Sub Chargement_UneCleDuGroupeCocheLaCaseEtRestaureLesAutres()
+    Sub Chargement_UneCleDuGroupeCocheLaCaseSansEcrireLesAutres()
         NouvelleFenetre()
         Creer(HKCR & "Drive\shellex\ContextMenuHandlers\Sharing")
         Creer(AVGDossiers)
@@ -69,15 +69,16 @@ Public Class PanneauxTests
         Assert.True(MyProject.Forms.Bureau.CheckBox1.Checked)
         Dim Autres = Panneau(1, MyProject.Forms.Autres_sur_fichier)
         Assert.Equal({False, True, False, False, False, False, False, False}, {Autres.CheckBox1.Checked, Autres.CheckBox2.Checked, Autres.CheckBox3.Checked, Autres.CheckBox4.Checked, Autres.CheckBox5.Checked, Autres.CheckBox6.Checked, Autres.CheckBox7.Checked, Autres.CheckBox8.Checked})
-        Assert.True(Existe(HKCR & "Directory\shellex\CopyHookHandlers\Sharing"))
+        Assert.False(Existe(HKCR & "Directory\shellex\CopyHookHandlers\Sharing"))
         Assert.True(Panneau(2, MyProject.Forms.Power_AMC_15).CheckBox11.Checked)
-        Assert.Equal("PowerAMC.MTM.15", Microsoft.Win32.Registry.GetValue(HKCR & ".MTM", "", Nothing))
+        Assert.Null(Microsoft.Win32.Registry.GetValue(HKCR & ".MTM", "", Nothing))
         Dim Batch = Panneau(3, MyProject.Forms.Powerbatch_6)
         Assert.Equal({False, True, False}, {Batch.CheckBox1.Checked, Batch.CheckBox2.Checked, Batch.CheckBox3.Checked})
+        Assert.False(Existe(HKLM & "SOFTWARE\Classes\batfile\shell\PBEdit\command"))
         Assert.True(Panneau(4, MyProject.Forms.AVG10).CheckBox1.Checked)
-        Assert.True(Existe(AVGFichiers))
+        Assert.False(Existe(AVGFichiers))
         Assert.True(Panneau(5, MyProject.Forms.Spybot).CheckBox33.Checked)
-        Assert.True(Existe(HKCR & "*\shell\sdfiles\command"))
+        Assert.False(Existe(HKCR & "*\shell\sdfiles\command"))
     End Sub
 
     'Les chemins des modèles suivent OS64bits
