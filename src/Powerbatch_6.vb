@@ -2,13 +2,13 @@ Public Class Powerbatch_6
     Private Chargement As Boolean
 
     ''' <summary>
-    ''' Runs when the panel loads. If the per-user key under that SID path is missing, the panel is
+    ''' Runs when the panel loads. If the current user's key is missing, the panel is
     ''' disabled and any leftover menu entries are removed.
     ''' </summary>
     Private Sub Powerbatch_6_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Chargement = True
 
-        If RegistryUsersKeyIsNothing("S-1-5-21-1000000000-2000000000-3000000000-1000\Software\Astase\PowerBatch") Then
+        If My.Computer.Registry.CurrentUser.OpenSubKey("Software\Astase\PowerBatch") Is Nothing Then
             Me.Enabled = False
             ' An entry is removed only when its command subkey exists. The command subkey is
             ' deleted first, then the parent verb key.

@@ -25,6 +25,7 @@ Module Outils
             Next
         Next
         Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE", False)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Astase", False)
     End Sub
 
     'Affiche le panneau d'indice donné dans la fenêtre principale (son Load lit alors le registre)

@@ -2,7 +2,7 @@ Public Class PanneauxTests
 
     Const HKCR = "HKEY_CLASSES_ROOT\"
     Const HKLM = "HKEY_LOCAL_MACHINE\"
-    Const PowerBatch = "HKEY_USERS\S-1-5-21-1000000000-2000000000-3000000000-1000\Software\Astase\PowerBatch"
+    Const PowerBatch = "HKEY_CURRENT_USER\Software\Astase\PowerBatch"
     Const AVGFichiers = "HKEY_CLASSES_ROOT\*\shellex\ContextMenuHandlers\AVG9 Shell Extension"
     Const AVGDossiers = "HKEY_CLASSES_ROOT\Folder\ShellEx\ContextMenuHandlers\AVG9 Shell Extension"
     Const Processeur = "HKEY_LOCAL_MACHINE\HARDWARE\DESCRIPTION\System\CentralProcessor\0"
