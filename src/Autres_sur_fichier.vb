@@ -14,14 +14,14 @@ Public Class Autres_sur_fichier
         Chargement = True
         ' The box shows ticked if any single key of the group exists. It is unticked only when all
         ' of them are absent. And does not short-circuit, so every lookup runs.
-        If RegistryClassesRootKeyIsNothing("Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("CLSID\{450D8FBA-AD25-11D0-98A8-0800361B1103}\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("Drive\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") Then
+        If RegistryClassesRootKeyIsNothing("Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("CLSID\{450D8FBA-AD25-11D0-98A8-0800361B1103}\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") And RegistryClassesRootKeyIsNothing("Drive\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}") Then
             CheckBox3.CheckState = CheckState.Unchecked
         Else
             CheckBox3.CheckState = CheckState.Checked
         End If
 
         ' Same any-key-present rule as above, over ten Sharing locations.
-        If RegistryClassesRootKeyIsNothing("Directory\shellex\PropertySheetHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directory\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directory\Background\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Drive\shellex\PropertySheetHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Drive\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directandy\Shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("*\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directandy\Background\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("LibraryFolder\background\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("UserLibraryFolder\shellex\ContextMenuHandlers\Sharing") Then
+        If RegistryClassesRootKeyIsNothing("Directory\shellex\PropertySheetHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directory\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directory\Background\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Drive\shellex\PropertySheetHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Drive\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directory\Shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("*\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("Directory\Background\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("LibraryFolder\background\shellex\ContextMenuHandlers\Sharing") And RegistryClassesRootKeyIsNothing("UserLibraryFolder\shellex\ContextMenuHandlers\Sharing") Then
             CheckBox2.CheckState = CheckState.Unchecked
         Else
             CheckBox2.CheckState = CheckState.Checked
@@ -71,8 +71,8 @@ Public Class Autres_sur_fichier
         ' Chr(13) puts each key path on its own tooltip line. The text is for display only and
         ' nothing reads it back.
         Infobulle(CheckBox1, "HKEY_CLASSES_ROOT\exefile\shell\runas" & Chr(13) & "HKEY_CLASSES_ROOT\exefile\shell\runas\command")
-        Infobulle(CheckBox2, "HKEY_CLASSES_ROOT\Directandy\Shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\*\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directandy\Background\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Drive\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Drive\shellex\PropertySheetHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\LibraryFolder\background\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\UserLibraryFolder\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\Background\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\PropertySheetHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\CopyHookHandlers\Sharing")
-        Infobulle(CheckBox3, "HKEY_CLASSES_ROOT\Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\CLSID\{450D8FBA-AD25-11D0-98A8-0800361B1103}\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\Drive\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\PropertySheetHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
+        Infobulle(CheckBox2, "HKEY_CLASSES_ROOT\Directory\Shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\*\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\Background\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Drive\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Drive\shellex\PropertySheetHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\LibraryFolder\background\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\UserLibraryFolder\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\Background\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\ContextMenuHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\PropertySheetHandlers\Sharing" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\CopyHookHandlers\Sharing")
+        Infobulle(CheckBox3, "HKEY_CLASSES_ROOT\Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\CLSID\{450D8FBA-AD25-11D0-98A8-0800361B1103}\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\Drive\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}" & Chr(13) & "HKEY_CLASSES_ROOT\Directory\shellex\PropertySheetHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
         Infobulle(CheckBox4, "HKEY_CLASSES_ROOT\Folder\ShellEx\ContextMenuHandlers\Library Location")
         Infobulle(CheckBox5, "HKEY_CLASSES_ROOT\exefile\shellex\ContextMenuHandlers\Compatibility" & Chr(13) & "HKEY_CLASSES_ROOT\lnkfile\shellex\ContextMenuHandlers\Compatibility" & Chr(13) & "HKEY_CLASSES_ROOT\batfile\shellex\ContextMenuHandlers\Compatibility" & Chr(13) & "HKEY_CLASSES_ROOT\cmdfile\shellex\ContextMenuHandlers\Compatibility" & Chr(13) & "HKEY_CLASSES_ROOT\Msi.Package\shellex\ContextMenuHandlers\Compatibility")
         Infobulle(CheckBox7, "HKEY_CLASSES_ROOT\*\shellex\ContextMenuHandlers\{90AA3A4E-1CBA-4233-B8BB-535773D48449}")
@@ -114,12 +114,12 @@ Public Class Autres_sur_fichier
         If Chargement Then Exit Sub
         If CheckBox2.Checked = True Then
 
-            CreateRegistryKey("Directandy\Shellex\ContextMenuHandlers\Sharing")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directandy\Shellex\ContextMenuHandlers\Sharing", "", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}")
+            CreateRegistryKey("Directory\Shellex\ContextMenuHandlers\Sharing")
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directory\Shellex\ContextMenuHandlers\Sharing", "", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}")
             CreateRegistryKey("*\shellex\ContextMenuHandlers\Sharing")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\*\shellex\ContextMenuHandlers\Sharing", "", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}")
-            CreateRegistryKey("Directandy\Background\shellex\ContextMenuHandlers\Sharing")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directandy\Background\shellex\ContextMenuHandlers\Sharing", "", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}")
+            CreateRegistryKey("Directory\Background\shellex\ContextMenuHandlers\Sharing")
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directory\Background\shellex\ContextMenuHandlers\Sharing", "", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}")
             CreateRegistryKey("Drive\shellex\ContextMenuHandlers\Sharing")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Drive\shellex\ContextMenuHandlers\Sharing", "", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}")
             CreateRegistryKey("Drive\shellex\PropertySheetHandlers\Sharing")
@@ -137,9 +137,9 @@ Public Class Autres_sur_fichier
             CreateRegistryKey("Directory\shellex\CopyHookHandlers\Sharing")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directory\shellex\CopyHookHandlers\Sharing", "", "{f81e9010-6ea4-11ce-a7ff-00aa003ca9f6}")
         Else
-            DeleteRegistryKey("Directandy\Shellex\ContextMenuHandlers\Sharing")
+            DeleteRegistryKey("Directory\Shellex\ContextMenuHandlers\Sharing")
             DeleteRegistryKey("*\shellex\ContextMenuHandlers\Sharing")
-            DeleteRegistryKey("Directandy\Background\shellex\ContextMenuHandlers\Sharing")
+            DeleteRegistryKey("Directory\Background\shellex\ContextMenuHandlers\Sharing")
             DeleteRegistryKey("Drive\shellex\ContextMenuHandlers\Sharing")
             DeleteRegistryKey("Drive\shellex\PropertySheetHandlers\Sharing")
             DeleteRegistryKey("LibraryFolder\background\shellex\ContextMenuHandlers\Sharing")
@@ -157,8 +157,8 @@ Public Class Autres_sur_fichier
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         If Chargement Then Exit Sub
         If CheckBox3.Checked = True Then
-            CreateRegistryKey("Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}", "", "")
+            CreateRegistryKey("Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}", "", "")
             CreateRegistryKey("AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}", "", "")
             CreateRegistryKey("CLSID\{450D8FBA-AD25-11D0-98A8-0800361B1103}\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
@@ -171,7 +171,7 @@ Public Class Autres_sur_fichier
             CreateRegistryKey("Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
             CreateRegistryKey("Directory\shellex\PropertySheetHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
         Else
-            DeleteRegistryKey("Directandy\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
+            DeleteRegistryKey("Directory\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
             DeleteRegistryKey("AllFilesystemObjects\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
             DeleteRegistryKey("CLSID\{450D8FBA-AD25-11D0-98A8-0800361B1103}\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
             DeleteRegistryKey("Drive\shellex\ContextMenuHandlers\{596AB062-B4D2-4215-9F74-E9109B0A8153}")
