@@ -72,16 +72,16 @@ Module GlobalFonctions
     'Créer une InfoBulle et lui donner un texte
     Public Sub Infobulle(ByVal Control As Control, ByVal Text As String)
         ' Each call makes a new balloon ToolTip with a fixed title for the given control.
-        Dim LaBoule As New ToolTip
-        LaBoule.ToolTipTitle = "Clé(s) concernée(s) :"
-        LaBoule.IsBalloon = True
-        LaBoule.SetToolTip(Control, Text)
+        Dim LaBulle As New ToolTip
+        LaBulle.ToolTipTitle = "Clé(s) concernée(s) :"
+        LaBulle.IsBalloon = True
+        LaBulle.SetToolTip(Control, Text)
     End Sub
     Public Sub Infobulle(ByVal Title As String, ByVal Control As Control, ByVal Text As String)
-        Dim LaBoule As New ToolTip
-        LaBoule.ToolTipTitle = Title
-        LaBoule.IsBalloon = True
-        LaBoule.SetToolTip(Control, Text)
+        Dim LaBulle As New ToolTip
+        LaBulle.ToolTipTitle = Title
+        LaBulle.IsBalloon = True
+        LaBulle.SetToolTip(Control, Text)
     End Sub
 
     'Affiche ou masque un Form dans la fenêtre principale
@@ -103,7 +103,7 @@ Module GlobalFonctions
     'Affiche ou masque un Form dans la fenêtre principale
     Public Sub AfficherForm(ByVal Formulaire As Form, ByVal value As Boolean, ByVal coordonnees As Drawing.Point)
         ' Same as the other overload, but the caller chooses the position inside MainForm.
-        Formulaire.Location = New Point(coordonnees)
+        Formulaire.Location = coordonnees
         If value Then
             Formulaire.TopLevel = False
             MainForm.Controls.Add(Formulaire)

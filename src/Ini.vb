@@ -18,7 +18,7 @@ Module Ini
         (ByVal lpApplicationName As String, _
          ByVal lpKeyName As String, _
          ByVal lpString As String, _
-         ByVal lplFileName As String) As Integer
+         ByVal lpFileName As String) As Integer
 
     ''' <summary>
     ''' The preferences file sits next to the executable.
@@ -66,7 +66,7 @@ Module Ini
     End Function
 
     Public Function LineExists(ByVal value As String)
-        If String.Compare(value, "", True) = "0" Then
+        If String.Compare(value, "", True) = 0 Then
             Return False
         Else
             Return True
